@@ -46,14 +46,57 @@ Public Class AnalyserForm
         parseLogFile(tbLogFilePath.Text)
     End Sub
 
+    ''' <summary>
+    ''' Lists each POSIX string once and maps it to the first IANA zone that gave it.
+    ''' </summary>
     Protected Sub collectUniqueTimezones()
+
+        For Each tz As KeyValuePair(Of String, oTimeZoneCalc) In dictMasterTimezoneDetails
+            If Not dictReverseIANA.ContainsKey(tz.Value.POSIXTimezone) Then
+                dictReverseIANA.Add(tz.Value.POSIXTimezone, tz.Key)
+                cbPOSIXTimezone.Items.Add(tz.Value.POSIXTimezone)
+            End If
+        Next
 
     End Sub
 
+    ''' <summary>
+    ''' A line names a time zone when a word starting with a letter and holding a slash (the IANA
+    ''' name) is followed by another word (its POSIX TZ string). Other lines are skipped.
+    ''' </summary>
     Protected Sub parseLogFile(ByVal sourceFile As String)
 
+        dictMasterTimezoneDetails = New Dictionary(Of String, oTimeZoneCalc)
+        dictReverseIANA = New Dictionary(Of String, String)
+        cbPOSIXTimezone.Items.Clear()
+        tbxIANA.Clear()
 
+        Dim lines As String()
+        Try
+            lines = System.IO.File.ReadAllLines(sourceFile)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
 
+        For Each line As String In lines
+            Dim words As String() = line.Split(New Char() {" "c, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries)
+            For i As Integer = 0 To words.Length - 2
+                If Char.IsLetter(words(i)(0)) And words(i).Contains("/") Then
+                    dictMasterTimezoneDetails(words(i)) = New oTimeZoneCalc With {.POSIXTimezone = words(i + 1)}
+                    Exit For
+                End If
+            Next
+        Next
+
+        collectUniqueTimezones()
+    End Sub
+
+    Private Sub cbPOSIXTimezone_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbPOSIXTimezone.SelectedIndexChanged
+        ' Clearing the list raises this with no entry chosen.
+        If cbPOSIXTimezone.SelectedIndex >= 0 Then
+            tbxIANA.Text = dictReverseIANA(cbPOSIXTimezone.SelectedItem)
+        End If
     End Sub
 
 End Class

@@ -16,7 +16,8 @@ Public Class Form1
             FileOpen(1, "config.cfg", OpenMode.Input)
 
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         Dim MyDatasource As String
