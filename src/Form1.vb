@@ -73,7 +73,7 @@ Public Class Form1
             ' A log file is any name that starts with a digit and ends in LOG in any case. The
             ' second loop must use the same test, or the progress value can pass its maximum.
             If IsNumeric(Mid(file.Name, 1, 1)) Then
-                If UCase(Mid(file.Name, Len(file.Name) - 2, 3)) = "LOG" Then
+                If UCase(Strings.Right(file.Name, 3)) = "LOG" Then
                     y = y + 1
                 End If
             End If
@@ -84,7 +84,7 @@ Public Class Form1
 
         For Each file In Files
             If IsNumeric(Mid(file.Name, 1, 1)) Then
-                If UCase(Mid(file.Name, Len(file.Name) - 2, 3)) = "LOG" Then
+                If UCase(Strings.Right(file.Name, 3)) = "LOG" Then
                     Dim read As New System.IO.StreamReader(DirInfo.FullName & file.Name)
 
                     Do While read.Peek() >= 0

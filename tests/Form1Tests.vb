@@ -69,13 +69,19 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub LoadCfgFileBuildsTheConnectionStringFromTrimmedValues()
+    Public Sub LoadCfgFileStopsWhenTheFileIsMissingElseBuildsTheConnectionStringFromTrimmedValues()
         Dim before As String = Environment.CurrentDirectory
-        File.WriteAllLines(Path.Combine(logs, "config.cfg"), {" srv ", "db ", "True", " user", "pw ", "c:\logs", "c:\out"})
         Environment.CurrentDirectory = logs
+        ' Closes the message box that reports the missing file.
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot form).ToList().ForEach(Sub(f) f.Close())
         Try
             form.LoadCfgFile()
+            Assert.Null(form.ConStr)
+            File.WriteAllLines("config.cfg", {" srv ", "db ", "True", " user", "pw ", "c:\logs", "c:\out"})
+            form.LoadCfgFile()
         Finally
+            closer.Dispose()
             Environment.CurrentDirectory = before
         End Try
         Assert.Equal("Data Source=srv;Initial Catalog=db;Persist Security Info=True;User ID=user;Password=pw", form.ConStr)
