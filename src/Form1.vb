@@ -46,9 +46,9 @@ Public Class Form1
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Call SortSomeCrap()
+        Call AnalyzeLogFiles()
     End Sub
-    Sub SortSomeCrap()
+    Sub AnalyzeLogFiles()
 
         ListView1.Items.Clear()
 
