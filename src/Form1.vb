@@ -216,8 +216,7 @@ Public Class Form1
 
         ' The name is read as MMDDYY, so "MMDDYY.LOG" gives "20YY-MM-DD". This only holds for
         ' years 2000 to 2099.
-        Dim filedate As String = "20" & Mid(fname, 5, 2) & "-" & Mid(fname, 1, 2) & "-" & Mid(fname, 3, 2)
-        Return filedate
+        Return "20" & Mid(fname, 5, 2) & "-" & Mid(fname, 1, 2) & "-" & Mid(fname, 3, 2)
 
     End Function
 
@@ -228,7 +227,7 @@ Public Class Form1
     Private Sub btnBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowser.Click
         ' The dialog opens at the current path. If it is cancelled, SelectedPath keeps that path
         ' and the text box is unchanged.
-        FolderBrowserDialog1.SelectedPath = (txtLogPath.Text)
+        FolderBrowserDialog1.SelectedPath = txtLogPath.Text
         FolderBrowserDialog1.ShowDialog()
         txtLogPath.Text = Me.FolderBrowserDialog1.SelectedPath
 
@@ -237,18 +236,13 @@ Public Class Form1
     Function ContainsText(ByVal textin As String, ByVal searchterm As String) As Boolean
 
         Dim cnt As Integer
-        Dim d As Boolean = False
         ' The comparison ignores case. A term longer than the line skips the loop and returns
         ' False. An empty term matches at position 1, so every line matches.
         For cnt = 1 To Len(textin) + 1 - Len(searchterm)
-            If UCase((Mid(textin, cnt, Len(searchterm)))) = UCase(searchterm) Then
-                d = True
-                Exit For
+            If UCase(Mid(textin, cnt, Len(searchterm))) = UCase(searchterm) Then
+                Return True
             End If
         Next
-        If d = True Then
-            Return True
-        End If
         Return False
 
     End Function
